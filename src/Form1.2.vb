@@ -20,13 +20,8 @@ Partial Public Class Form1
             Form4.DataGridView5.Item(0, a).Style.BackColor = Color.White
         Next
 
-        If Form6.DataGridView1.Rows.Count > 0 Then
-            ' Removes rows from the top Count - 1 times, so one row always stays, which is the
-            ' new-row placeholder when the grid allows adding rows.
-            For a = 0 To Form6.DataGridView1.Rows.Count - 2
-                Form6.DataGridView1.Rows.RemoveAt(0)
-            Next
-        End If
+        ' Empties the worked QSO list, so a reload does not add its rows twice.
+        data_table.Clear()
 
         TotalQSO = 0
         totalDXCC = 0
@@ -247,7 +242,7 @@ Partial Public Class Form1
             ' signs come out upper-case too.
             strTemp = strTemp.ToUpper
             ' Only lines starting with "<" count, so header text and indented lines are skipped.
-            If Left(strTemp, 1) = "<" Then
+            If Strings.Left(strTemp, 1) = "<" Then
                 If InStr(strTemp, "<EOR>") = 0 Then
                     ' A record can span several lines, which are joined until the line holding
                     ' <EOR>.

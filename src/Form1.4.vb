@@ -22,8 +22,7 @@ Partial Public Class Form1
             ' 0 when the text is absent.
             If posQSL <> 0 Or posLOTW <> 0 Then
                 totalFT8LOTW = totalFT8LOTW + 1
-                ' Only the FT8 and JT65 branches set strWC. Every other mode leaves whatever value
-                ' the previous record set.
+                ' strWC is the W/C of the worked QSO list, which holds FT8, JT9, JT65 and T10.
                 strWC = "C"
             Else : strWC = "W"
             End If
@@ -77,6 +76,8 @@ Partial Public Class Form1
             totalJT9 = totalJT9 + 1
             If posQSL <> 0 Or posLOTW <> 0 Then
                 totalJT9LOTW = totalJT9LOTW + 1
+                strWC = "C"
+            Else : strWC = "W"
             End If
 
             If InStr(strJT9dxcc, strDXCC) = 0 Then
@@ -158,6 +159,8 @@ Partial Public Class Form1
             totalT10 = totalT10 + 1
             If posQSL <> 0 Or posLOTW <> 0 Then
                 totalT10LOTW = totalT10LOTW + 1
+                strWC = "C"
+            Else : strWC = "W"
             End If
 
             If InStr(strT10DXCC, strDXCC) = 0 Then

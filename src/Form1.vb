@@ -356,7 +356,6 @@ Partial Public Class Form1
         ' Form6 and Form4 here are the default form instances, so this binding and the zone rows
         ' belong to whichever instance those names return when the forms are later shown.
         bs.DataSource = data_table
-        Form6.DataGridView1.DataSource = bs
 
         ' These columns must be added before the With block below, because it reaches Columns(0)
         ' to Columns(4) through the binding. The order of the adds fixes those indexes, so
@@ -366,6 +365,8 @@ Partial Public Class Form1
         data_table.Columns.Add("Mode")
         data_table.Columns.Add("W/C")
         data_table.Columns.Add("QSO Date Time")
+        ' The grid is bound only once the table has its columns; bound before, it gets none.
+        Form6.DataGridView1.DataSource = bs
 
         With Form6.DataGridView1
             .Columns(0).Width = 100
