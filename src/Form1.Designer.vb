@@ -744,21 +744,21 @@ Partial Class Form1
         '
         'TextBox4
         '
-        Me.TextBox4.Location = New System.Drawing.Point(40, 0)
+        ' Shown but outside the form: the binding of a hidden text box writes nothing back.
+        Me.TextBox4.Location = New System.Drawing.Point(-100, 0)
         Me.TextBox4.Name = "TextBox4"
         Me.TextBox4.Size = New System.Drawing.Size(10, 10)
         Me.TextBox4.DataBindings.Add(New System.Windows.Forms.Binding("Text", My.MySettings.Default, "FileName", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.TextBox4.Text = My.MySettings.Default.FileName
-        Me.TextBox4.Visible = False
         '
         'TextBox5
         '
-        Me.TextBox5.Location = New System.Drawing.Point(50, 0)
+        ' Shown but outside the form: the binding of a hidden text box writes nothing back.
+        Me.TextBox5.Location = New System.Drawing.Point(-100, 0)
         Me.TextBox5.Name = "TextBox5"
         Me.TextBox5.Size = New System.Drawing.Size(10, 10)
         Me.TextBox5.DataBindings.Add(New System.Windows.Forms.Binding("Text", My.MySettings.Default, "FileTitle", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.TextBox5.Text = My.MySettings.Default.FileTitle
-        Me.TextBox5.Visible = False
         '
         'ListView1
         '

@@ -37,7 +37,7 @@ Partial Class Form6
         '
         Me.Label3.Location = New System.Drawing.Point(12, 8)
         Me.Label3.Name = "Label3"
-        Me.Label3.Size = New System.Drawing.Size(420, 30)
+        Me.Label3.Size = New System.Drawing.Size(500, 30)
         '
         'DataGridView1
         '
@@ -48,7 +48,7 @@ Partial Class Form6
         Me.DataGridView1.Location = New System.Drawing.Point(12, 72)
         Me.DataGridView1.Name = "DataGridView1"
         Me.DataGridView1.RowHeadersVisible = False
-        Me.DataGridView1.Size = New System.Drawing.Size(420, 420)
+        Me.DataGridView1.Size = New System.Drawing.Size(500, 420)
         Me.DataGridView1.TabIndex = 6
         '
         'Button1
@@ -115,7 +115,7 @@ Partial Class Form6
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(444, 504)
+        Me.ClientSize = New System.Drawing.Size(524, 504)
         Me.Controls.Add(Me.DataGridView1)
         Me.Controls.Add(Me.Label3)
         Me.Controls.Add(Me.Button1)
