@@ -40,7 +40,10 @@ Partial Public Class Form1
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
         If FileName = "" Then Exit Sub
 
+        ' Check() sets Label25 to FT8, so the mode shown before the reload is put back after it.
+        Dim strShown As String = Label25.Text
         Check()
+        Label25.Text = strShown
 
         ' Label25 selects which mode's worked list (TextBox1) and confirmed list (TextBox2) are
         ' shown.

@@ -92,11 +92,16 @@ Public Class MainWindowTests
         Dim f = Start(path)
         Try
             f.ShowWorkedQSOToolStripMenuItem.PerformClick()
-            File.AppendAllText(path, Rec("JA1XYZ", "40M", "FT8", "339", "25", "AS", "02", "QSL_RCVD") & vbCrLf)
+            Click(f.Label56)
+            File.AppendAllText(path, Rec("JA1XYZ", "40M", "FT8", "339", "25", "AS", "02", "QSL_RCVD") & vbCrLf &
+                               Rec("VK2AB", "15M", "JT65", "150", "30", "OC", "03") & vbCrLf)
             f.Button3.PerformClick()
             Assert.Equal(" 2 / 1", f.Label12.Text)
             Assert.Equal(" 2 / 1", f.Label54.Text)
-            Assert.Equal({"K1ABC", "JA1XYZ"}, Rows(Forms.Form6.DataGridView1, 0))
+            Assert.Equal({"K1ABC", "JA1XYZ", "VK2AB"}, Rows(Forms.Form6.DataGridView1, 0))
+            ' The JT65 list shown before the reload is shown again after it.
+            Assert.Equal("JT65", f.Label25.Text)
+            Assert.Equal({"W|Australia"}, Rows(f.DataGridView1, 0, 1))
         Finally
             f.Close()
         End Try
