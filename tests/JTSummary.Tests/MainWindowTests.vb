@@ -123,24 +123,31 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub CqZoneWindowColoursWorkedAndConfirmedZones()
+        ' A new Form4, as at a program start: each Form1_Load adds its zone rows to the one there is.
+        Forms.Form4 = Nothing
         Dim f = Start(WriteLog(
             Rec("K1ABC", "20M", "FT8", "291", "5", "NA", "01", "QSL_RCVD"),
             Rec("JA1XYZ", "20M", "FT8", "339", "25", "AS", "02"),
             Rec("DL1AA", "20M", "JT9", "230", "14", "EU", "03"),
-            Rec("DL1AB", "20M", "JT9", "230", "14", "EU", "04", "LOTW_QSL_RCVD")))
+            Rec("DL1AB", "20M", "JT9", "230", "14", "EU", "04", "LOTW_QSL_RCVD"),
+            Rec("TF3AA", "20M", "JT9", "242", "40", "EU", "05")))
         Try
             f.TestToolStripMenuItem.PerformClick()
             Dim z = Forms.Form4
             Assert.True(z.Visible)
+            Assert.Equal(40, z.DataGridView2.Rows.Count)
+            Assert.False(z.DataGridView2.Rows(39).IsNewRow)
+            Assert.Equal(" 40", z.DataGridView2.Item(0, 39).Value)
+            Assert.Equal(Color.Orange, z.DataGridView2.Item(0, 39).Style.BackColor)
             Assert.Equal(Green, z.DataGridView1.Item(0, 4).Style.BackColor)
             Assert.Equal(Color.Orange, z.DataGridView1.Item(0, 24).Style.BackColor)
             Assert.Equal(Green, z.DataGridView2.Item(0, 13).Style.BackColor)
             Assert.Equal(Color.White, z.DataGridView2.Item(0, 4).Style.BackColor)
             Assert.Equal(Color.Orange, z.DataGridView5.Item(0, 24).Style.BackColor)
             Assert.Equal(" 1 / 2", z.Label1.Text)
-            Assert.Equal(" 1 / 1", z.Label2.Text)
+            Assert.Equal(" 1 / 2", z.Label2.Text)
             Assert.Equal(" 0 / 0", z.Label3.Text)
-            Assert.Equal(" 2 / 3", z.Label10.Text)
+            Assert.Equal(" 2 / 4", z.Label10.Text)
             Assert.Equal("Confirmed/Worked CQ zone", z.Label5.Text)
         Finally
             f.Close()
