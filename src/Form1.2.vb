@@ -303,8 +303,8 @@ Partial Public Class Form1
 
 
                         ' Pads DXCC numbers to three digits, e.g. "5" becomes "005" and "91"
-                        ' becomes "091". "0" is kept unpadded.
-                        If lenDXCC = 1 And Not (strDXCC = "0") Then 'Single digit DXCC number
+                        ' becomes "091". "0" becomes "000" too, so no code is found inside another.
+                        If lenDXCC = 1 Then 'Single digit DXCC number
                             strDXCC = "00" & strDXCC
                         ElseIf lenDXCC = 2 Then
                             strDXCC = "0" & strDXCC
@@ -325,7 +325,7 @@ Partial Public Class Form1
 
                         Mode_WorkedContinentCheck()
                         Mode_CheckQSLLOTW()
-                        If Not (strCQZone = "0") Then 'CQZ "0" is not on the island
+                        If Not (strCQZone = "0" Or strCQZone = "") Then 'CQZ "0" is not on the island, and "" is no CQZ tag
                             CQZone_Check()
                         End If
 

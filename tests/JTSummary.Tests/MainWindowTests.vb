@@ -214,29 +214,33 @@ Public Class MainWindowTests
         Dim path = WriteLog(
             "<CALL:4>VE3X <BAND:3>20M <MODE:3>FT8 <CQZ:1>4" & vbCrLf & "<CONT:2>NA <DXCC:1>1 <QSL_RCVD:1>Y <EOR>",
             Rec("P40A", "20M", "FT8", "91", "9", "SA", "02", "LOTW_QSL_RCVD"),
-            Rec("K1ABC", "20M", "FT8", "291", "5", "NA", "03"))
+            Rec("K1ABC", "20M", "FT8", "291", "5", "NA", "03"),
+            Rec("W1AW/MM", "20M", "FT8", "0", "5", "NA", "04"))
         Dim f = Start(path)
         Try
-            Assert.Equal(" 3 / 2", f.Label12.Text)
-            Assert.Equal(" 3 / 2", f.Label54.Text)
-            Assert.Equal({"C|Aruba", "C|Canada", "W|United States of America"}, Rows(f.DataGridView1, 0, 1))
+            Assert.Equal(" 4 / 2", f.Label12.Text)
+            ' Entity 0 counts though "0" stands in the codes 001 and 091 listed before it.
+            Assert.Equal(" 4 / 2", f.Label54.Text)
+            Assert.Equal(" 4 / 2", f.Label7.Text)
+            Assert.Equal({"W|000", "C|Aruba", "C|Canada", "W|United States of America"}, Rows(f.DataGridView1, 0, 1))
         Finally
             f.Close()
         End Try
     End Sub
 
     <Fact>
-    Public Sub PskCountsBySubmodeOtherModesOnlyAsRecordsAndZoneZeroIsSkipped()
+    Public Sub PskCountsBySubmodeOtherModesOnlyAsRecordsAndZoneZeroOrNoneIsSkipped()
         Dim f = Start(WriteLog(
             Rec("G4ABC", "20M", "PSK", "223", "14", "EU", "01", "", "PSK63"),
             Rec("KH6AA", "20M", "FT4", "110", "31", "OC", "02"),
-            Rec("XX9XX", "20M", "FT8", "291", "0", "NA", "03")))
+            Rec("XX9XX", "20M", "FT8", "291", "0", "NA", "03"),
+            Rec("W1AW", "20M", "FT8", "291", "", "NA", "04")))
         Try
             Assert.Equal(" 1 / 0", f.Label65.Text)
             Assert.Equal(" 0 / 0", f.Label64.Text)
-            Assert.Equal(" 1 / 0", f.Label12.Text)
-            Assert.Equal(" 2 / 0", f.Label5.Text)
-            Assert.StartsWith(" 3 records", f.Label29.Text)
+            Assert.Equal(" 2 / 0", f.Label12.Text)
+            Assert.Equal(" 3 / 0", f.Label5.Text)
+            Assert.StartsWith(" 4 records", f.Label29.Text)
             Assert.Equal(" 0 / 0", Forms.Form4.Label1.Text)
         Finally
             f.Close()
