@@ -32,17 +32,17 @@ Partial Public Class Form1
 
                 ' CQ zones are tracked only for FT8, JT9 and Digi_1. JT65 and T10 contacts add no
                 ' zones to Digi_1.
-                If InStr(strFT8CQZ, strCQZone) = 0 Then
+                If InStr(vbNewLine & strFT8CQZ, vbNewLine & strCQZone & vbNewLine) = 0 Then
                     strFT8CQZ = strFT8CQZ & strCQZone & vbNewLine
                     totalFT8CQZ += 1
                 End If
 
-                If InStr(strDigi_1CQZ, strCQZone) = 0 Then
+                If InStr(vbNewLine & strDigi_1CQZ, vbNewLine & strCQZone & vbNewLine) = 0 Then
                     strDigi_1CQZ = strDigi_1CQZ & strCQZone & vbNewLine
                     totalDigi_1CQZ += 1
                 End If
 
-                If InStr(strFT8DXCC, strDXCC) = 0 Then
+                If InStr(vbNewLine & strFT8DXCC, vbNewLine & strDXCC & vbNewLine) = 0 Then
                     strFT8DXCC = strFT8DXCC & strDXCC & vbNewLine
                     totalFT8DXCC += 1
                 End If
@@ -51,27 +51,27 @@ Partial Public Class Form1
                 ' worked list. A country first worked without confirmation is still added here by
                 ' a later confirmed contact. For example, contacts W, W, C for one country give
                 ' DXCC 1 and DXCCLOTW 1.
-                If InStr(strFT8DXCCLOTW, strDXCC) = 0 And posLOTW <> 0 Then
+                If InStr(vbNewLine & strFT8DXCCLOTW, vbNewLine & strDXCC & vbNewLine) = 0 And posLOTW <> 0 Then
                     strFT8DXCCLOTW = strFT8DXCCLOTW & strDXCC & vbNewLine
                     totalFT8DXCCLOTW += 1
                 End If
 
-                If InStr(strDigi_1DXCC, strDXCC) = 0 Then
+                If InStr(vbNewLine & strDigi_1DXCC, vbNewLine & strDXCC & vbNewLine) = 0 Then
                     strDigi_1DXCC = strDigi_1DXCC & strDXCC & vbNewLine
                     totalDigi_1DXCC += 1
                 End If
 
-                If InStr(strDigi_1DXCCLOTW, strDXCC) = 0 And posLOTW <> 0 Then
+                If InStr(vbNewLine & strDigi_1DXCCLOTW, vbNewLine & strDXCC & vbNewLine) = 0 And posLOTW <> 0 Then
                     strDigi_1DXCCLOTW = strDigi_1DXCCLOTW & strDXCC & vbNewLine
                     totalDigi_1DXCCLOTW += 1
                 End If
 
-                If InStr(strDigi_2DXCC, strDXCC) = 0 Then
+                If InStr(vbNewLine & strDigi_2DXCC, vbNewLine & strDXCC & vbNewLine) = 0 Then
                     strDigi_2DXCC = strDigi_2DXCC & strDXCC & vbNewLine
                     totalDigi_2DXCC += 1
                 End If
 
-                If InStr(strDigi_2DXCCLOTW, strDXCC) = 0 And posLOTW <> 0 Then
+                If InStr(vbNewLine & strDigi_2DXCCLOTW, vbNewLine & strDXCC & vbNewLine) = 0 And posLOTW <> 0 Then
                     strDigi_2DXCCLOTW = strDigi_2DXCCLOTW & strDXCC & vbNewLine
                     totalDigi_2DXCCLOTW += 1
                 End If
@@ -86,43 +86,43 @@ Partial Public Class Form1
                     totalJT9LOTW += 1
                 End If
 
-                If InStr(strJT9CQZ, strCQZone) = 0 Then
+                If InStr(vbNewLine & strJT9CQZ, vbNewLine & strCQZone & vbNewLine) = 0 Then
                     strJT9CQZ = strJT9CQZ & strCQZone & vbNewLine
                     totalJT9CQZ += 1
                 End If
 
-                If InStr(strDigi_1CQZ, strCQZone) = 0 Then
+                If InStr(vbNewLine & strDigi_1CQZ, vbNewLine & strCQZone & vbNewLine) = 0 Then
                     strDigi_1CQZ = strDigi_1CQZ & strCQZone & vbNewLine
                     totalDigi_1CQZ += 1
                 End If
 
-                If InStr(strJT9dxcc, strDXCC) = 0 Then
+                If InStr(vbNewLine & strJT9dxcc, vbNewLine & strDXCC & vbNewLine) = 0 Then
                     strJT9dxcc = strJT9dxcc & strDXCC & vbNewLine
                     totalJT9DXCC += 1
                 End If
 
-                If InStr(strJT9dxccLOTW, strDXCC) = 0 And posLOTW <> 0 Then
+                If InStr(vbNewLine & strJT9dxccLOTW, vbNewLine & strDXCC & vbNewLine) = 0 And posLOTW <> 0 Then
                     strJT9dxccLOTW = strJT9dxccLOTW & strDXCC & vbNewLine
                     totalJT9DXCCLOTW += 1
                 End If
 
-                If InStr(strDigi_1DXCC, strDXCC) = 0 Then
+                If InStr(vbNewLine & strDigi_1DXCC, vbNewLine & strDXCC & vbNewLine) = 0 Then
                     strDigi_1DXCC = strDigi_1DXCC & strDXCC & vbNewLine
                     totalDigi_1DXCC += 1
                 End If
 
-                If InStr(strDigi_1DXCCLOTW, strDXCC) = 0 And posLOTW <> 0 Then
+                If InStr(vbNewLine & strDigi_1DXCCLOTW, vbNewLine & strDXCC & vbNewLine) = 0 And posLOTW <> 0 Then
                     strDigi_1DXCCLOTW = strDigi_1DXCCLOTW & strDXCC & vbNewLine
                     totalDigi_1DXCCLOTW += 1
                 End If
 
 
-                If InStr(strDigi_2DXCC, strDXCC) = 0 Then
+                If InStr(vbNewLine & strDigi_2DXCC, vbNewLine & strDXCC & vbNewLine) = 0 Then
                     strDigi_2DXCC = strDigi_2DXCC & strDXCC & vbNewLine
                     totalDigi_2DXCC += 1
                 End If
 
-                If InStr(strDigi_2DXCCLOTW, strDXCC) = 0 And posLOTW <> 0 Then
+                If InStr(vbNewLine & strDigi_2DXCCLOTW, vbNewLine & strDXCC & vbNewLine) = 0 And posLOTW <> 0 Then
                     strDigi_2DXCCLOTW = strDigi_2DXCCLOTW & strDXCC & vbNewLine
                     totalDigi_2DXCCLOTW += 1
                 End If
@@ -138,33 +138,33 @@ Partial Public Class Form1
                     totalJT65LOTW += 1
                 End If
 
-                If InStr(strJT65DXCC, strDXCC) = 0 Then
+                If InStr(vbNewLine & strJT65DXCC, vbNewLine & strDXCC & vbNewLine) = 0 Then
                     strJT65DXCC = strJT65DXCC & strDXCC & vbNewLine
                     totalJT65DXCC += 1
                 End If
 
-                If InStr(strJT65DXCCLOTW, strDXCC) = 0 And posLOTW <> 0 Then
+                If InStr(vbNewLine & strJT65DXCCLOTW, vbNewLine & strDXCC & vbNewLine) = 0 And posLOTW <> 0 Then
                     strJT65DXCCLOTW = strJT65DXCCLOTW & strDXCC & vbNewLine
                     totalJT65DXCCLOTW += 1
                 End If
 
 
-                If InStr(strDigi_1DXCC, strDXCC) = 0 Then
+                If InStr(vbNewLine & strDigi_1DXCC, vbNewLine & strDXCC & vbNewLine) = 0 Then
                     strDigi_1DXCC = strDigi_1DXCC & strDXCC & vbNewLine
                     totalDigi_1DXCC += 1
                 End If
 
-                If InStr(strDigi_1DXCCLOTW, strDXCC) = 0 And posLOTW <> 0 Then
+                If InStr(vbNewLine & strDigi_1DXCCLOTW, vbNewLine & strDXCC & vbNewLine) = 0 And posLOTW <> 0 Then
                     strDigi_1DXCCLOTW = strDigi_1DXCCLOTW & strDXCC & vbNewLine
                     totalDigi_1DXCCLOTW += 1
                 End If
 
-                If InStr(strDigi_2DXCC, strDXCC) = 0 Then
+                If InStr(vbNewLine & strDigi_2DXCC, vbNewLine & strDXCC & vbNewLine) = 0 Then
                     strDigi_2DXCC = strDigi_2DXCC & strDXCC & vbNewLine
                     totalDigi_2DXCC += 1
                 End If
 
-                If InStr(strDigi_2DXCCLOTW, strDXCC) = 0 And posLOTW <> 0 Then
+                If InStr(vbNewLine & strDigi_2DXCCLOTW, vbNewLine & strDXCC & vbNewLine) = 0 And posLOTW <> 0 Then
                     strDigi_2DXCCLOTW = strDigi_2DXCCLOTW & strDXCC & vbNewLine
                     totalDigi_2DXCCLOTW += 1
                 End If
@@ -180,33 +180,33 @@ Partial Public Class Form1
                     totalT10LOTW += 1
                 End If
 
-                If InStr(strT10DXCC, strDXCC) = 0 Then
+                If InStr(vbNewLine & strT10DXCC, vbNewLine & strDXCC & vbNewLine) = 0 Then
                     strT10DXCC = strT10DXCC & strDXCC & vbNewLine
                     totalT10DXCC += 1
                 End If
 
-                If InStr(strT10DXCCLOTW, strDXCC) = 0 And posLOTW <> 0 Then
+                If InStr(vbNewLine & strT10DXCCLOTW, vbNewLine & strDXCC & vbNewLine) = 0 And posLOTW <> 0 Then
                     strT10DXCCLOTW = strT10DXCCLOTW & strDXCC & vbNewLine
                     totalT10DXCCLOTW += 1
                 End If
 
 
-                If InStr(strDigi_1DXCC, strDXCC) = 0 Then
+                If InStr(vbNewLine & strDigi_1DXCC, vbNewLine & strDXCC & vbNewLine) = 0 Then
                     strDigi_1DXCC = strDigi_1DXCC & strDXCC & vbNewLine
                     totalDigi_1DXCC += 1
                 End If
 
-                If InStr(strDigi_1DXCCLOTW, strDXCC) = 0 And posLOTW <> 0 Then
+                If InStr(vbNewLine & strDigi_1DXCCLOTW, vbNewLine & strDXCC & vbNewLine) = 0 And posLOTW <> 0 Then
                     strDigi_1DXCCLOTW = strDigi_1DXCCLOTW & strDXCC & vbNewLine
                     totalDigi_1DXCCLOTW += 1
                 End If
 
-                If InStr(strDigi_2DXCC, strDXCC) = 0 Then
+                If InStr(vbNewLine & strDigi_2DXCC, vbNewLine & strDXCC & vbNewLine) = 0 Then
                     strDigi_2DXCC = strDigi_2DXCC & strDXCC & vbNewLine
                     totalDigi_2DXCC += 1
                 End If
 
-                If InStr(strDigi_2DXCCLOTW, strDXCC) = 0 And posLOTW <> 0 Then
+                If InStr(vbNewLine & strDigi_2DXCCLOTW, vbNewLine & strDXCC & vbNewLine) = 0 And posLOTW <> 0 Then
                     strDigi_2DXCCLOTW = strDigi_2DXCCLOTW & strDXCC & vbNewLine
                     totalDigi_2DXCCLOTW += 1
                 End If
@@ -222,22 +222,22 @@ Partial Public Class Form1
                     totalRTTYLOTW += 1
                 End If
 
-                If InStr(strRTTYDXCC, strDXCC) = 0 Then
+                If InStr(vbNewLine & strRTTYDXCC, vbNewLine & strDXCC & vbNewLine) = 0 Then
                     strRTTYDXCC = strRTTYDXCC & strDXCC & vbNewLine
                     totalRTTYDXCC += 1
                 End If
 
-                If InStr(strRTTYDXCCLOTW, strDXCC) = 0 And posLOTW <> 0 Then
+                If InStr(vbNewLine & strRTTYDXCCLOTW, vbNewLine & strDXCC & vbNewLine) = 0 And posLOTW <> 0 Then
                     strRTTYDXCCLOTW = strRTTYDXCCLOTW & strDXCC & vbNewLine
                     totalRTTYDXCCLOTW += 1
                 End If
 
-                If InStr(strDigi_2DXCC, strDXCC) = 0 Then
+                If InStr(vbNewLine & strDigi_2DXCC, vbNewLine & strDXCC & vbNewLine) = 0 Then
                     strDigi_2DXCC = strDigi_2DXCC & strDXCC & vbNewLine
                     totalDigi_2DXCC += 1
                 End If
 
-                If InStr(strDigi_2DXCCLOTW, strDXCC) = 0 And posLOTW <> 0 Then
+                If InStr(vbNewLine & strDigi_2DXCCLOTW, vbNewLine & strDXCC & vbNewLine) = 0 And posLOTW <> 0 Then
                     strDigi_2DXCCLOTW = strDigi_2DXCCLOTW & strDXCC & vbNewLine
                     totalDigi_2DXCCLOTW += 1
                 End If
@@ -258,22 +258,22 @@ Partial Public Class Form1
                             totalPSK31LOTW += 1
                         End If
 
-                        If InStr(strPSK31DXCC, strDXCC) = 0 Then
+                        If InStr(vbNewLine & strPSK31DXCC, vbNewLine & strDXCC & vbNewLine) = 0 Then
                             strPSK31DXCC = strPSK31DXCC & strDXCC & vbNewLine
                             totalPSK31DXCC += 1
                         End If
 
-                        If InStr(strPSK31DXCCLOTW, strDXCC) = 0 And posLOTW <> 0 Then
+                        If InStr(vbNewLine & strPSK31DXCCLOTW, vbNewLine & strDXCC & vbNewLine) = 0 And posLOTW <> 0 Then
                             strPSK31DXCCLOTW = strPSK31DXCCLOTW & strDXCC & vbNewLine
                             totalPSK31DXCCLOTW += 1
                         End If
 
-                        If InStr(strDigi_2DXCC, strDXCC) = 0 Then
+                        If InStr(vbNewLine & strDigi_2DXCC, vbNewLine & strDXCC & vbNewLine) = 0 Then
                             strDigi_2DXCC = strDigi_2DXCC & strDXCC & vbNewLine
                             totalDigi_2DXCC += 1
                         End If
 
-                        If InStr(strDigi_2DXCCLOTW, strDXCC) = 0 And posLOTW <> 0 Then
+                        If InStr(vbNewLine & strDigi_2DXCCLOTW, vbNewLine & strDXCC & vbNewLine) = 0 And posLOTW <> 0 Then
                             strDigi_2DXCCLOTW = strDigi_2DXCCLOTW & strDXCC & vbNewLine
                             totalDigi_2DXCCLOTW += 1
                         End If
@@ -288,22 +288,22 @@ Partial Public Class Form1
                             totalPSK63LOTW += 1
                         End If
 
-                        If InStr(strPSK63DXCC, strDXCC) = 0 Then
+                        If InStr(vbNewLine & strPSK63DXCC, vbNewLine & strDXCC & vbNewLine) = 0 Then
                             strPSK63DXCC = strPSK63DXCC & strDXCC & vbNewLine
                             totalPSK63DXCC += 1
                         End If
 
-                        If InStr(strPSK63DXCCLOTW, strDXCC) = 0 And posLOTW <> 0 Then
+                        If InStr(vbNewLine & strPSK63DXCCLOTW, vbNewLine & strDXCC & vbNewLine) = 0 And posLOTW <> 0 Then
                             strPSK63DXCCLOTW = strPSK63DXCCLOTW & strDXCC & vbNewLine
                             totalPSK63DXCCLOTW += 1
                         End If
 
-                        If InStr(strDigi_2DXCC, strDXCC) = 0 Then
+                        If InStr(vbNewLine & strDigi_2DXCC, vbNewLine & strDXCC & vbNewLine) = 0 Then
                             strDigi_2DXCC = strDigi_2DXCC & strDXCC & vbNewLine
                             totalDigi_2DXCC += 1
                         End If
 
-                        If InStr(strDigi_2DXCCLOTW, strDXCC) = 0 And posLOTW <> 0 Then
+                        If InStr(vbNewLine & strDigi_2DXCCLOTW, vbNewLine & strDXCC & vbNewLine) = 0 And posLOTW <> 0 Then
                             strDigi_2DXCCLOTW = strDigi_2DXCCLOTW & strDXCC & vbNewLine
                             totalDigi_2DXCCLOTW += 1
                         End If
@@ -318,21 +318,21 @@ Partial Public Class Form1
                             totalPSK125LOTW += 1
                         End If
 
-                        If InStr(strPSK125DXCC, strDXCC) = 0 Then
+                        If InStr(vbNewLine & strPSK125DXCC, vbNewLine & strDXCC & vbNewLine) = 0 Then
                             strPSK125DXCC = strPSK125DXCC & strDXCC & vbNewLine
                             totalPSK125DXCC += 1
                         End If
 
-                        If InStr(strPSK125DXCCLOTW, strDXCC) = 0 And posLOTW <> 0 Then
+                        If InStr(vbNewLine & strPSK125DXCCLOTW, vbNewLine & strDXCC & vbNewLine) = 0 And posLOTW <> 0 Then
                             strPSK125DXCCLOTW = strPSK125DXCCLOTW & strDXCC & vbNewLine
                             totalPSK125DXCCLOTW += 1
                         End If
 
-                        If InStr(strDigi_2DXCC, strDXCC) = 0 Then
+                        If InStr(vbNewLine & strDigi_2DXCC, vbNewLine & strDXCC & vbNewLine) = 0 Then
                             strDigi_2DXCC = strDigi_2DXCC & strDXCC & vbNewLine
                             totalDigi_2DXCC += 1
                         End If
-                        If InStr(strDigi_2DXCCLOTW, strDXCC) = 0 And posLOTW <> 0 Then
+                        If InStr(vbNewLine & strDigi_2DXCCLOTW, vbNewLine & strDXCC & vbNewLine) = 0 And posLOTW <> 0 Then
                             strDigi_2DXCCLOTW = strDigi_2DXCCLOTW & strDXCC & vbNewLine
                             totalDigi_2DXCCLOTW += 1
                         End If
@@ -349,12 +349,12 @@ Partial Public Class Form1
                                 End If
 
 
-                                If InStr(strCWDXCC, strDXCC) = 0 Then
+                                If InStr(vbNewLine & strCWDXCC, vbNewLine & strDXCC & vbNewLine) = 0 Then
                                     strCWDXCC = strCWDXCC & strDXCC & vbNewLine
                                     totalCWDXCC += 1
                                 End If
 
-                                If InStr(strCWDXCCLOTW, strDXCC) = 0 And posLOTW <> 0 Then
+                                If InStr(vbNewLine & strCWDXCCLOTW, vbNewLine & strDXCC & vbNewLine) = 0 And posLOTW <> 0 Then
                                     strCWDXCCLOTW = strCWDXCCLOTW & strDXCC & vbNewLine
                                     totalCWDXCCLOTW += 1
                                 End If
@@ -368,12 +368,12 @@ Partial Public Class Form1
                                 End If
 
 
-                                If InStr(strSSBDXCC, strDXCC) = 0 Then
+                                If InStr(vbNewLine & strSSBDXCC, vbNewLine & strDXCC & vbNewLine) = 0 Then
                                     strSSBDXCC = strSSBDXCC & strDXCC & vbNewLine
                                     totalSSBDXCC += 1
                                 End If
 
-                                If InStr(strSSBDXCCLOTW, strDXCC) = 0 And posLOTW <> 0 Then
+                                If InStr(vbNewLine & strSSBDXCCLOTW, vbNewLine & strDXCC & vbNewLine) = 0 And posLOTW <> 0 Then
                                     strSSBDXCCLOTW = strSSBDXCCLOTW & strDXCC & vbNewLine
                                     totalSSBDXCCLOTW += 1
                                 End If
@@ -384,12 +384,12 @@ Partial Public Class Form1
 
         ' Runs for every record whatever its mode, so the Mix set also holds countries from modes
         ' that are tallied nowhere else.
-        If InStr(strMixDXCC, strDXCC) = 0 Then
+        If InStr(vbNewLine & strMixDXCC, vbNewLine & strDXCC & vbNewLine) = 0 Then
             strMixDXCC = strMixDXCC & strDXCC & vbNewLine
             totalMixDXCC += 1
         End If
 
-        If InStr(strMixDXCCLOTW, strDXCC) = 0 And posLOTW <> 0 Then
+        If InStr(vbNewLine & strMixDXCCLOTW, vbNewLine & strDXCC & vbNewLine) = 0 And posLOTW <> 0 Then
             strMixDXCCLOTW = strMixDXCCLOTW & strDXCC & vbNewLine
             totalMixDXCCLOTW += 1
 
