@@ -96,9 +96,9 @@ Partial Class Form1
         Me.ViewToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.HideEntityListToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ShowContinentChartToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ShowBandChartToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
-        Me.TestToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ShowCQZoneToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ShowWorkedQSOToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.MenuStrip1.SuspendLayout()
@@ -805,7 +805,7 @@ Partial Class Form1
         '
         'ViewToolStripMenuItem
         '
-        Me.ViewToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.HideEntityListToolStripMenuItem, Me.ShowContinentChartToolStripMenuItem, Me.ToolStripMenuItem1, Me.ToolStripSeparator1, Me.TestToolStripMenuItem, Me.ShowWorkedQSOToolStripMenuItem})
+        Me.ViewToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.HideEntityListToolStripMenuItem, Me.ShowContinentChartToolStripMenuItem, Me.ShowBandChartToolStripMenuItem, Me.ToolStripSeparator1, Me.ShowCQZoneToolStripMenuItem, Me.ShowWorkedQSOToolStripMenuItem})
         Me.ViewToolStripMenuItem.Name = "ViewToolStripMenuItem"
         Me.ViewToolStripMenuItem.Text = "View"
         '
@@ -819,19 +819,19 @@ Partial Class Form1
         Me.ShowContinentChartToolStripMenuItem.Name = "ShowContinentChartToolStripMenuItem"
         Me.ShowContinentChartToolStripMenuItem.Text = "Show continent chart"
         '
-        'ToolStripMenuItem1
+        'ShowBandChartToolStripMenuItem
         '
-        Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
-        Me.ToolStripMenuItem1.Text = "Show band chart"
+        Me.ShowBandChartToolStripMenuItem.Name = "ShowBandChartToolStripMenuItem"
+        Me.ShowBandChartToolStripMenuItem.Text = "Show band chart"
         '
         'ToolStripSeparator1
         '
         Me.ToolStripSeparator1.Name = "ToolStripSeparator1"
         '
-        'TestToolStripMenuItem
+        'ShowCQZoneToolStripMenuItem
         '
-        Me.TestToolStripMenuItem.Name = "TestToolStripMenuItem"
-        Me.TestToolStripMenuItem.Text = "Show CQ zone"
+        Me.ShowCQZoneToolStripMenuItem.Name = "ShowCQZoneToolStripMenuItem"
+        Me.ShowCQZoneToolStripMenuItem.Text = "Show CQ zone"
         '
         'ShowWorkedQSOToolStripMenuItem
         '
@@ -942,10 +942,10 @@ Partial Class Form1
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents Label26 As System.Windows.Forms.Label
     Friend WithEvents Label27 As System.Windows.Forms.Label
-    Friend WithEvents TestToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ShowCQZoneToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Label28 As System.Windows.Forms.Label
     Friend WithEvents Label30 As System.Windows.Forms.Label
-    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ShowBandChartToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Label31 As System.Windows.Forms.Label
     Friend WithEvents Label32 As System.Windows.Forms.Label
     Friend WithEvents Label33 As System.Windows.Forms.Label

@@ -197,7 +197,7 @@ Partial Public Class Form1
         Form6.Close()
     End Sub
 
-    Private Sub TestToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TestToolStripMenuItem.Click
+    Private Sub ShowCQZoneToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ShowCQZoneToolStripMenuItem.Click
         Form4.Show()
     End Sub
 
@@ -406,7 +406,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub ToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem1.Click
+    Private Sub ShowBandChartToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ShowBandChartToolStripMenuItem.Click
         Form5.Show()
 
     End Sub

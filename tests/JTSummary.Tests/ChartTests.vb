@@ -62,7 +62,7 @@ Public Class ChartTests
         Dim f = Start(Log())
         Try
             CheckChart(Function()
-                           f.ToolStripMenuItem1.PerformClick()
+                           f.ShowBandChartToolStripMenuItem.PerformClick()
                            Return Forms.Form5
                        End Function,
                        "160M=0 80M=1 40M=0 30M=0 20M=2 17M=0 15M=0 12M=0 10M=0 6M=0",
@@ -76,8 +76,8 @@ Public Class ChartTests
     Public Sub ClosingTheMainWindowClosesTheOthers()
         Dim f = Start(Log())
         f.ShowContinentChartToolStripMenuItem.PerformClick()
-        f.ToolStripMenuItem1.PerformClick()
-        f.TestToolStripMenuItem.PerformClick()
+        f.ShowBandChartToolStripMenuItem.PerformClick()
+        f.ShowCQZoneToolStripMenuItem.PerformClick()
         f.ShowWorkedQSOToolStripMenuItem.PerformClick()
         Dim others As Form() = {Forms.Form2, Forms.Form5, Forms.Form4, Forms.Form6}
         Assert.All(others, Sub(o) Assert.True(o.Visible))

@@ -132,7 +132,7 @@ Public Class MainWindowTests
             Rec("DL1AB", "20M", "JT9", "230", "14", "EU", "04", "LOTW_QSL_RCVD"),
             Rec("TF3AA", "20M", "JT9", "242", "40", "EU", "05")))
         Try
-            f.TestToolStripMenuItem.PerformClick()
+            f.ShowCQZoneToolStripMenuItem.PerformClick()
             Dim z = Forms.Form4
             Assert.True(z.Visible)
             Assert.Equal(40, z.DataGridView2.Rows.Count)
