@@ -408,77 +408,77 @@ Partial Public Class Form1
         ' the ratio as a percentage with one decimal in the current culture: 45 / 60 = 0.75 shows
         ' as "75.0 %".
         If totalFT8 <> 0 Then
-            Label34.Text = (CDbl(totalFT8LoTW) / CDbl(totalFT8)).ToString("P1")
+            Label34.Text = (totalFT8LOTW / totalFT8).ToString("P1")
         Else
             Label34.Text = "0"
         End If
         If totalJT9 <> 0 Then
-            Label35.Text = (CDbl(totalJT9LOTW) / CDbl(totalJT9)).ToString("P1")
+            Label35.Text = (totalJT9LOTW / totalJT9).ToString("P1")
         Else
             Label35.Text = "0"
         End If
 
         If totalJT65 <> 0 Then
-            Label36.Text = (CDbl(totalJT65LOTW) / CDbl(totalJT65)).ToString("P1")
+            Label36.Text = (totalJT65LOTW / totalJT65).ToString("P1")
         Else
             Label36.Text = "0"
         End If
         If totalT10 <> 0 Then
-            Label37.Text = (CDbl(totalT10LOTW) / CDbl(totalT10)).ToString("P1")
+            Label37.Text = (totalT10LOTW / totalT10).ToString("P1")
         Else
             Label37.Text = "0"
         End If
         If totalDigi_1 <> 0 Then
-            Label38.Text = (CDbl(totalDigi_1LoTW) / CDbl(totalDigi_1)).ToString("P1")
+            Label38.Text = (totalDigi_1LOTW / totalDigi_1).ToString("P1")
         Else
             Label38.Text = "0"
         End If
 
         If totalRTTY <> 0 Then
-            Label39.Text = (CDbl(totalRTTYLOTW) / CDbl(totalRTTY)).ToString("P1")
+            Label39.Text = (totalRTTYLOTW / totalRTTY).ToString("P1")
         Else
             Label39.Text = "0"
         End If
         If totalPSK31 <> 0 Then
-            Label40.Text = (CDbl(totalPSK31LOTW) / CDbl(totalPSK31)).ToString("P1")
+            Label40.Text = (totalPSK31LOTW / totalPSK31).ToString("P1")
         Else
             Label40.Text = "0"
         End If
 
         If totalPSK63 <> 0 Then
-            Label41.Text = (CDbl(totalPSK63LOTW) / CDbl(totalPSK63)).ToString("P1")
+            Label41.Text = (totalPSK63LOTW / totalPSK63).ToString("P1")
         Else
             Label41.Text = "0"
         End If
 
         If totalPSK125 <> 0 Then
-            Label42.Text = (CDbl(totalPSK125LOTW) / CDbl(totalPSK125)).ToString("P1")
+            Label42.Text = (totalPSK125LOTW / totalPSK125).ToString("P1")
         Else
             Label42.Text = "0"
         End If
 
         If totalDigi_2 <> 0 Then
-            Label43.Text = (CDbl(totalDigi_2LoTW) / CDbl(totalDigi_2)).ToString("P1")
+            Label43.Text = (totalDigi_2LOTW / totalDigi_2).ToString("P1")
         Else
             Label43.Text = "0"
         End If
         If totalCW <> 0 Then
-            Label44.Text = (CDbl(totalCWLOTW) / CDbl(totalCW)).ToString("P1")
+            Label44.Text = (totalCWLOTW / totalCW).ToString("P1")
         Else
             Label44.Text = "0"
         End If
         If totalSSB <> 0 Then
-            Label45.Text = (CDbl(totalSSBLOTW) / CDbl(totalSSB)).ToString("P1")
+            Label45.Text = (totalSSBLOTW / totalSSB).ToString("P1")
         Else
             Label45.Text = "0"
         End If
         If totalSSTV <> 0 Then
-            Label46.Text = (CDbl(totalSSTVLOTW) / CDbl(totalSSTV)).ToString("P1")
+            Label46.Text = (totalSSTVLOTW / totalSSTV).ToString("P1")
         Else
             Label46.Text = "0"
         End If
         If TotalQSO <> 0 Then
-            Label47.Text = (CDbl(totalQSO_LoTW) / CDbl(TotalQSO)).ToString("P1")
+            Label47.Text = (totalQSO_LoTW / TotalQSO).ToString("P1")
         Else
             Label47.Text = "0"
         End If

@@ -76,8 +76,8 @@ Partial Public Class Form1
     Dim strPrefix As String
     Dim flagCSVFile As Boolean
     Dim totalFT8LOTW As Integer
-    Dim totalJT9LOTW As String
-    Dim totalJT65LOTW As String
+    Dim totalJT9LOTW As Integer
+    Dim totalJT65LOTW As Integer
     Dim totalT10LOTW As Integer
     Dim totalRTTYLOTW As Integer
     Dim totalPSK31LOTW As Integer
