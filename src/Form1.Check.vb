@@ -1,7 +1,4 @@
-Imports System.Runtime.InteropServices
-
 Partial Public Class Form1
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Rescans the whole ADIF logbook in FileName from scratch, zeroing every tally first, then

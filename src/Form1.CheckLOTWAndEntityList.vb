@@ -1,9 +1,4 @@
-Imports System.Windows.Forms.DataVisualization.Charting
-Imports System.ComponentModel
-Imports System.Runtime.InteropServices
-
 Partial Public Class Form1
-    Inherits System.Windows.Forms.Form
 
 #Region "集計"
 

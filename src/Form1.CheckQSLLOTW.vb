@@ -1,6 +1,4 @@
 Partial Public Class Form1
-    Inherits System.Windows.Forms.Form
-
 
     ''' <summary>
     ''' Tallies one record that the caller has already parsed. strMode, strSubmode, strDXCC, posQSL

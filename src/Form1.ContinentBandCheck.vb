@@ -1,10 +1,4 @@
-Imports System.Data.OleDb
-
 Partial Public Class Form1
-    Inherits Form
-
-
-
 
     ''' <summary>
     ''' Counts one contact from strMode, strCont and strBand, which must all be set before each

@@ -1,36 +1,4 @@
-Imports System.IO
 Partial Public Class Form1
-    Inherits System.Windows.Forms.Form
-
-    ' DXCC
-
-    ' DXCC LOTW
-
-    ' FT8
-
-    ' JT9
-
-    ' JT65
-
-    ' T10
-
-    ' Digital_1
-
-    ' FT8 LOTW
-
-    ' JT9 LOTW
-
-
-    ' JT65 LOTW
-
-
-    ' T10 LOTW
-
-
-    ' Digital_1 LOTW
-
-    'Windows フォーム デザイナで必要です。
-
 
     ''' <summary>
     ''' Nothing is shown until a logbook has been opened. Check() runs again each time, then the
@@ -411,7 +379,6 @@ Partial Public Class Form1
 
     End Sub
 
-    'QSO ListのDATAGRIDVIEW1用　１：SORT ２：SHOW ON SCREEN　３：SETUP　４：FOR DATA GRID VEIW1
     Private Sub ShowWorkedQSOToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ShowWorkedQSOToolStripMenuItem.Click
 
         ' The wording here must match ColorSet, where a row counts as confirmed when it is marked

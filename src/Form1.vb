@@ -1,4 +1,3 @@
-Imports System.Windows.Forms.DataVisualization.Charting
 Imports System.IO
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
