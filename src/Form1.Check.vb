@@ -233,7 +233,6 @@ Partial Public Class Form1
 
         Do Until EOF(1) = True
 
-            strTemp = ""
             strTemp = LineInput(1)
             ' Upper-casing makes tag searches case-insensitive, and stored values such as call
             ' signs come out upper-case too.

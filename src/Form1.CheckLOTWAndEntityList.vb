@@ -595,7 +595,7 @@ Partial Public Class Form1
         Next
 
         Dim dxcc() As String
-        Dim jppre() As String
+        Dim prefixRow() As String
         For Each item As String In TextBox3.Lines
             If item <> "" Then
 
@@ -608,16 +608,14 @@ Partial Public Class Form1
 
                 While Not EOF(2)
 
-                    strTemp2 = ""
-
                     strTemp2 = LineInput(2)
-                    jppre = strTemp2.Split(",")
+                    prefixRow = strTemp2.Split(",")
 
                     ' The first row whose first field equals the code replaces the code with that
                     ' row's second field. A matching row must have at least two comma-separated
                     ' fields. If no row matches, the code itself is shown.
-                    If dxcc(1) = jppre(0) Then
-                        dxcc(1) = jppre(1)
+                    If dxcc(1) = prefixRow(0) Then
+                        dxcc(1) = prefixRow(1)
                         Exit While
                     End If
                 End While

@@ -30,12 +30,12 @@ Public Class Form2
             Chart1.Series.Item(colName).Font = New Font("Arial", 8, FontStyle.Bold)
             'set XValue member which is a value of the first column 
             'its means that values of the first column will be displayed on X axis in this case the category
-            Chart1.Series.Item(colName).XValueMember = ds.Tables(0).Columns(0).ColumnName.ToString
+            Chart1.Series.Item(colName).XValueMember = ds.Tables(0).Columns(0).ColumnName
             'set x grid false
             Chart1.ChartAreas(0).AxisX.MajorGrid.Enabled = False
             Chart1.ChartAreas(0).AxisX.MinorGrid.Enabled = False
             'set YValue means that values of the colName column will be displayed on Y axis 
-            Chart1.Series.Item(colName).YValueMembers = (colName)
+            Chart1.Series.Item(colName).YValueMembers = colName
         Next
         Chart1.ChartAreas(0).AxisX.Title = "Continent"
         Chart1.DataBind()

@@ -20,10 +20,10 @@ Public Class Form5
             Chart1.Series.Item(colName).Label = "#VALY"
             Chart1.Series.Item(colName).Font = New Font("Arial", 8, FontStyle.Bold)
             ' The band names of the first column are the X axis.
-            Chart1.Series.Item(colName).XValueMember = ds.Tables(0).Columns(0).ColumnName.ToString
+            Chart1.Series.Item(colName).XValueMember = ds.Tables(0).Columns(0).ColumnName
             Chart1.ChartAreas(0).AxisX.MajorGrid.Enabled = False
             Chart1.ChartAreas(0).AxisX.MinorGrid.Enabled = False
-            Chart1.Series.Item(colName).YValueMembers = (colName)
+            Chart1.Series.Item(colName).YValueMembers = colName
         Next
         Chart1.ChartAreas(0).AxisX.Title = "Band"
         Chart1.DataBind()
